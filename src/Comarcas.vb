@@ -4,10 +4,7 @@ Imports System.Data.Objects.DataClasses
 '''<summary>
 ''' No Metadocumentation available.
 ''' </summary>
-<Serializable(),  _
- System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="LocalVDModel", Name:="Comarcas"),  _
- System.Runtime.Serialization.DataContractAttribute(IsReference:=true)>  _
-Public Class Comarcas
+Partial Public Class Comarcas
     Inherits System.Data.Objects.DataClasses.EntityObject
     
     '''<summary>
@@ -16,7 +13,7 @@ Public Class Comarcas
     '''<param name="codigoComarca">Initial value of the CodigoComarca property.</param>
     '''<param name="codigoProvincia">Initial value of the CodigoProvincia property.</param>
     Public Shared Function CreateComarcas(codigoComarca As String, codigoProvincia As String) As Comarcas
-        ' Both codes are non-nullable. Nombre is optional and stays Nothing.
+        ' Only CodigoComarca, the key, is non-nullable. Nombre is optional and stays Nothing.
         Dim resultado As Comarcas = New Comarcas
         resultado.CodigoComarca = codigoComarca
         resultado.CodigoProvincia = codigoProvincia
@@ -26,64 +23,8 @@ Public Class Comarcas
 
 #Region "Primitive Properties"
 
-    '''<summary>
-    ''' No Metadocumentation available.
-    '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
-     System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property CodigoComarca() As String
-        Get
-            Return Me._CodigoComarca
-        End Get
-        Set
-            ' Only the key setter compares first, because reporting a change to a key property of
-            ' an attached entity throws.
-            If (Me._CodigoComarca <> value) Then
-                Me.ReportPropertyChanging("CodigoComarca")
-                ' Throws a ConstraintException if value is Nothing.
-                Me._CodigoComarca = StructuralObject.SetValidValue(value, false)
-                Me.ReportPropertyChanged("CodigoComarca")
-            End If
-        End Set
-    End Property
     Private _CodigoComarca As String
-
-    '''<summary>
-    ''' No Metadocumentation available.
-    '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
-     System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property CodigoProvincia() As String
-        Get
-            Return Me._CodigoProvincia
-        End Get
-        Set
-            ' CodigoProvincia is required but is not part of the key, so it may change on an
-            ' attached entity. Every assignment is reported, even one that leaves the value
-            ' unchanged.
-            Me.ReportPropertyChanging("CodigoProvincia")
-            Me._CodigoProvincia = StructuralObject.SetValidValue(value, false)
-            Me.ReportPropertyChanged("CodigoProvincia")
-        End Set
-    End Property
     Private _CodigoProvincia As String
-
-    '''<summary>
-    ''' No Metadocumentation available.
-    '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
-     System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property Nombre() As String
-        Get
-            Return Me._Nombre
-        End Get
-        Set
-            Me.ReportPropertyChanging("Nombre")
-            ' Passing true lets Nothing through, since the column is nullable.
-            Me._Nombre = StructuralObject.SetValidValue(value, true)
-            Me.ReportPropertyChanged("Nombre")
-        End Set
-    End Property
     Private _Nombre As String
 
 #End Region
