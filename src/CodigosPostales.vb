@@ -12,16 +12,15 @@ Partial Public Class CodigosPostales
     '''<summary>
     ''' No Metadocumentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
+    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
      System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property CodigoPostal() As String
         Get
             Return Me._CodigoPostal
         End Get
         Set
-            ' The key is reported only when it really changes. An attached entity throws if a key
-            ' property is reported as changing, so assigning the same code again has to stay a
-            ' no-op.
+            ' Reported only when it really changes; the key of the model is CodigoCPN5, not this
+            ' code.
             If (Me._CodigoPostal <> value) Then
                 ' Changing must come before the field write so the tracker captures the old value.
                 ' Changed comes after it so the new value is recorded.

@@ -28,6 +28,7 @@ Public Module bbdd
         entidades.Metadata = String.Format("res://*/{0}.csdl|res://*/{0}.ssdl|res://*/{0}.msl", modelo)
         entidades.Provider = "Effort.Provider"
         entidades.ProviderConnectionString = almacen.ConnectionString
+        EsquemasMono.Registrar()
         Return entidades.ConnectionString
     End Function
 
