@@ -37,9 +37,9 @@ Partial Public Class CodigosPostales
             Return Me._CodigoCPN5
         End Get
         Set
-            ' Skips notifications when the value is unchanged; CodigoMunicipio below reports every
-            ' assignment, even of the same value.
-            If Me._CodigoCPN5 <> value Then
+            ' Skips notifications when the value is unchanged, except Nothing, which goes on to be
+            ' rejected; CodigoMunicipio below reports every assignment, even of the same value.
+            If Not String.Equals(Me._CodigoCPN5, value) OrElse value Is Nothing Then
                 Me.OnCodigoCPN5Changing(value)
                 ' Reported before the write so the change tracker keeps the original key.
                 Me.ReportPropertyChanging("CodigoCPN5")

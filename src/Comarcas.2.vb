@@ -39,9 +39,9 @@ Partial Public Class Comarcas
         End Get
         Set
             ' Only a real change raises notifications, so reassigning the same key leaves the
-            ' change tracker untouched. The non-key setters below have no such check and report
-            ' every assignment.
-            If Me._CodigoComarca <> value Then
+            ' change tracker untouched; Nothing always goes on to be rejected. The non-key setters
+            ' below have no such check and report every assignment.
+            If Not String.Equals(Me._CodigoComarca, value) OrElse value Is Nothing Then
                 ' The hook runs before the field changes, so an implementation sees the old value
                 ' in the field and the new one in its argument. If no partial implementation
                 ' exists, the call is dropped.

@@ -42,9 +42,9 @@ Public Class Municipios
             Return Me._CodigoMunicipio
         End Get
         Set(value As String)
-            ' The equality check keeps an unchanged key from raising notifications; the other
-            ' scalar setters report every assignment.
-            If Me._CodigoMunicipio <> value Then
+            ' The equality check keeps an unchanged key from raising notifications; Nothing always goes
+            ' on to be rejected. The other scalar setters report every assignment.
+            If Not String.Equals(Me._CodigoMunicipio, value) OrElse value Is Nothing Then
                 ' Must come before the write so the change tracker records the original value.
                 Me.ReportPropertyChanging("CodigoMunicipio")
                 ' False makes SetValidValue reject Nothing, in line with IsNullable:=False.

@@ -37,8 +37,9 @@ Public Class Provincias
             Return Me._CodigoProvincia
         End Get
         Set
-            ' Notifications only fire on a real change; Nombre below reports every assignment.
-            If Me._CodigoProvincia <> value Then
+            ' Notifications only fire on a real change, or for Nothing, which SetValidValue rejects;
+            ' Nombre below reports every assignment.
+            If Not String.Equals(Me._CodigoProvincia, value) OrElse value Is Nothing Then
                 Me.ReportPropertyChanging("CodigoProvincia")
                 ' False makes SetValidValue reject Nothing, since the key is non-nullable.
                 Me._CodigoProvincia = StructuralObject.SetValidValue(value, False)
