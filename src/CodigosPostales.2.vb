@@ -19,9 +19,9 @@ Partial Public Class CodigosPostales
     '''<param name="codigoCPN5">Initial value of the CodigoCPN5 property.</param>
     Public Shared Function CreateCodigosPostales(codigoCPN5 As String) As CodigosPostales
         ' Only the key is set; CodigoMunicipio and the Municipios link start empty.
-        Dim codigosPostales__1 As New CodigosPostales()
-        codigosPostales__1.CodigoCPN5 = codigoCPN5
-        Return codigosPostales__1
+        Dim resultado As New CodigosPostales()
+        resultado.CodigoCPN5 = codigoCPN5
+        Return resultado
     End Function
 
 #End Region

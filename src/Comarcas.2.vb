@@ -20,9 +20,9 @@ Partial Public Class Comarcas
     Public Shared Function CreateComarcas(codigoComarca As String) As Comarcas
         ' Only the key is set; every other property and the Provincias link start empty until
         ' assigned.
-        Dim comarcas__1 As New Comarcas()
-        comarcas__1.CodigoComarca = codigoComarca
-        Return comarcas__1
+        Dim resultado As New Comarcas()
+        resultado.CodigoComarca = codigoComarca
+        Return resultado
     End Function
 
 #End Region

@@ -23,9 +23,9 @@ Public Class Municipios
     Public Shared Function CreateMunicipios(codigoMunicipio As String) As Municipios
         ' Only the key is set; the comarca and the province start empty, both as codes and as
         ' links.
-        Dim municipios__1 As New Municipios()
-        municipios__1.CodigoMunicipio = codigoMunicipio
-        Return municipios__1
+        Dim resultado As New Municipios()
+        resultado.CodigoMunicipio = codigoMunicipio
+        Return resultado
     End Function
 
 #End Region

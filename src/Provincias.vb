@@ -19,9 +19,9 @@ Public Class Provincias
     Public Shared Function CreateProvincias(codigoProvincia As String) As Provincias
         ' Only the key is set; the name is empty and the Municipios collection starts with no
         ' items.
-        Dim provincias__1 As New Provincias()
-        provincias__1.CodigoProvincia = codigoProvincia
-        Return provincias__1
+        Dim resultado As New Provincias()
+        resultado.CodigoProvincia = codigoProvincia
+        Return resultado
     End Function
 
 #End Region
