@@ -9,7 +9,7 @@ Imports System.Runtime.Serialization
 ''' the other entities, its setters call no partial change hooks.
 ''' </summary>
 <EdmEntityTypeAttribute(NamespaceName:="LocalVDModel", Name:="Municipios"), _
- [Serializable](), _
+ Serializable(), _
  DataContractAttribute(IsReference:=True)> _
 Public Class Municipios
     Inherits EntityObject
