@@ -26,7 +26,7 @@ Public Class Reglas
 
     <Fact>
     Public Sub UnaClaveSoloSeNotificaCuandoCambiaDeVerdad()
-        Using ctx As LocalVDEntities = Trabajos.Nueva("Claves")
+        Using ctx As LocalVDEntities = Persistencia.Nueva("Claves")
             Dim comarca As Comarcas = Comarcas.CreateComarcas("11")
             Dim cp As CodigosPostales = CodigosPostales.CreateCodigosPostales("46100")
             ctx.CreateObjectSet(Of Comarcas)().AddObject(comarca)

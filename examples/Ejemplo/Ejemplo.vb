@@ -1,5 +1,5 @@
 ' Hace la parte del programa que aloja la biblioteca (App.config registra el proveedor Effort) y
-' recorre los trabajos de bdLocalVD: abre la BBDD, guarda unos datos y los vuelve a leer.
+' recorre el modelo de bdLocalVD: abre la BBDD, guarda unos datos y los vuelve a leer.
 Module Ejemplo
 
     Sub Main()

@@ -1,5 +1,5 @@
-' Un test por trabajo de bdLocalVD, cada uno sobre su propia BBDD y a través de Utilidades.
-Public Class Trabajos
+' Cada parte del modelo se guarda en su propia BBDD, abierta con Utilidades, y se vuelve a leer.
+Public Class Persistencia
 
     Friend Shared Function Nueva(ByVal nombre As String) As LocalVDEntities
         Dim ctx As LocalVDEntities = Utilidades.NuevaConexion(New BBDD With {.Servidor = "(localdb)\pruebas", .Fichero = nombre & ".mdf", .DataBase = nombre})
